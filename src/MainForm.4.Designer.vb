@@ -1,0 +1,61 @@
+Partial Class MainForm
+	Inherits System.Windows.Forms.Form
+	
+	
+	Public WithEvents cmdHDMOD1_COFDMMode As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C2_Get As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C2_Apply As System.Windows.Forms.Button
+	Public WithEvents Label19 As System.Windows.Forms.Label
+	Public WithEvents txtHDMOD1_C2 As System.Windows.Forms.TextBox
+	Public WithEvents cmdHDMOD1_C2_Up As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C2_Down As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C1_Get As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C1_Apply As System.Windows.Forms.Button
+	Public WithEvents Label20 As System.Windows.Forms.Label
+	Public WithEvents txtHDMOD1_C1 As System.Windows.Forms.TextBox
+	Public WithEvents cmbHDMOD1_Cx_Step As System.Windows.Forms.ComboBox
+	Public WithEvents cmdHDMOD1_C1_Up As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C1_Down As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C3_Get As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C3_Apply As System.Windows.Forms.Button
+	Public WithEvents Label21 As System.Windows.Forms.Label
+	Public WithEvents txtHDMOD1_C3 As System.Windows.Forms.TextBox
+	Public WithEvents cmdHDMOD1_C3_Up As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_C3_Down As System.Windows.Forms.Button
+	Public WithEvents cmbHDMOD1_DC_Step As System.Windows.Forms.ComboBox
+	Friend WithEvents picboxLogo2 As System.Windows.Forms.PictureBox
+	Friend WithEvents picboxLogo3 As System.Windows.Forms.PictureBox
+	Friend WithEvents picboxLogo4 As System.Windows.Forms.PictureBox
+	Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+	Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+	Public WithEvents lblHDMOD1GUIVersion As System.Windows.Forms.Label
+	Public WithEvents Label13 As System.Windows.Forms.Label
+	Public WithEvents lblAboutModel3 As System.Windows.Forms.Label
+	Public WithEvents lblAboutModel2 As System.Windows.Forms.Label
+	Public WithEvents lblAboutComments As System.Windows.Forms.Label
+	Public WithEvents lblAboutModel1 As System.Windows.Forms.Label
+	Friend WithEvents gbxCalibrate As System.Windows.Forms.GroupBox
+	Public WithEvents cmdHDMOD1_Cx_Get As System.Windows.Forms.Button
+	Public WithEvents lblHDMOD1_LeftLabel As System.Windows.Forms.Label
+	Friend WithEvents picboxLogo5 As System.Windows.Forms.PictureBox
+	Friend WithEvents picboxLogo6 As System.Windows.Forms.PictureBox
+	Friend WithEvents picboxLogo7 As System.Windows.Forms.PictureBox
+	Public WithEvents cmdMainStartMonitorTimer As System.Windows.Forms.Button
+	Public WithEvents cmdMainStartMonitorTimer_38400 As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_SWUpdate As System.Windows.Forms.Button
+	Public WithEvents txtHDMOD1Messages As System.Windows.Forms.TextBox
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents txtMainMonitorErrorCounter As System.Windows.Forms.TextBox
+	Public WithEvents txtMainMonitorCounter As System.Windows.Forms.TextBox
+	Friend WithEvents picboxLogo8 As System.Windows.Forms.PictureBox
+	Friend WithEvents picboxLogo9 As System.Windows.Forms.PictureBox
+	Public WithEvents lblHDMOD1HDCPMode As System.Windows.Forms.Label
+	Public WithEvents cmbHDMOD1HDCPMode As System.Windows.Forms.ComboBox
+	Friend WithEvents picboxLogo10 As System.Windows.Forms.PictureBox
+	Public WithEvents lblHDMOD1HDCPNote As System.Windows.Forms.Label
+	Public WithEvents Label2 As System.Windows.Forms.Label
+	Public WithEvents cmbHDMOD1AudioMode As System.Windows.Forms.ComboBox
+	Public WithEvents cmdHDMOD1_Upload_Table_x As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_Upload_Table_7 As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_Upload_Table_6 As System.Windows.Forms.Button
+End Class
