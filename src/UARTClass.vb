@@ -91,7 +91,7 @@ L0:
                 ' Takes only the bytes already received, without waiting, and appends them as hex
                 ' text.
                 k = UART.BytesToRead
-                UART.Read(SerialDataIn, 0, k)
+                If k > 0 Then UART.Read(SerialDataIn, 0, k)
                 For l = 0 To k - 1
                     strData = strData & FormatHexInBytes(Hex(SerialDataIn(l)))
                 Next l
@@ -111,7 +111,7 @@ L0:
         On Error GoTo L0
         ' Reads and drops whatever is buffered. Returns False if the read fails, for example when
         ' the port is closed.
-        UART.ReadExisting()
+        If UART.BytesToRead > 0 Then UART.ReadExisting()
         FlushUart = True
         Exit Function
 L0:
