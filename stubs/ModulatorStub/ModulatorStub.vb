@@ -67,6 +67,7 @@ Public Class ModulatorStub
             Catch
                 Exit Do
             End Try
+            If intCount = 0 Then Exit Do
             For i As Integer = 0 To intCount - 1
                 Buffer.Add(Chunk(i))
             Next
