@@ -48,7 +48,7 @@ Public Class DeviceTests
                F.cmbHDMOD1CodeRate.Text = "5/6"
                F.cmdHDMOD1_ApplyTx.PerformClick()
                Assert.Contains(": 020021400008000854D0", Log.Text)
-               Assert.Contains(": 020006450001000000000003", Log.Text)
+               Assert.Contains(": 0200064500010000000003", Log.Text)
                Assert.Equal({"30", "546", "5/6", "Done"}, {F.cmbHDMOD1TxChannel.Text, F.txtHDMOD1TxFrequency.Text, F.cmbHDMOD1CodeRate.Text, F.lblMainMSG.Text})
            End Sub)
     End Sub

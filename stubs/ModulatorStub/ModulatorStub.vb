@@ -142,7 +142,7 @@ Public Class ModulatorStub
                 ' 6 zero bytes, the 4-byte address, the length, then each 2-byte value low byte first.
                 Dim intAddress As Integer = CInt("&H" & Mid(shexData, 13, 8))
                 For i As Integer = 0 To CInt("&H" & Mid(shexData, 21, 2)) \ 2 - 1
-                    Registers(intAddress + 2 * i) = CInt("&H" & Mid(shexData, 27 + 4 * i, 2) & Mid(shexData, 25 + 4 * i, 2))
+                    Registers(intAddress + 2 * i) = CInt("&H" & Mid(shexData, 25 + 4 * i, 2) & Mid(shexData, 23 + 4 * i, 2))
                 Next
             Case "83" : FactoryDefaults()
             Case "88"
