@@ -18,6 +18,8 @@ Public Module Harness
 
     Private Sub Start()
         If Window IsNot Nothing Then Exit Sub
+        ' The program opens its tables and the bootloader from its own folder, as the start command runs it.
+        Environment.CurrentDirectory = Path.GetDirectoryName(New Uri(GetType(DVProbe.MainForm).Assembly.CodeBase).LocalPath)
         Dim strDevicePort As String = "/tmp/dvprobe-test-modulator"
         File.Delete(strPort)
         File.Delete(strDevicePort)
@@ -66,6 +68,7 @@ Public Module Harness
     Public Sub Connect(ByVal F As DVProbe.MainForm)
         Device.FactoryDefaults()
         Device.strSWVersion = "2.10"
+        F.TabCtrl.SelectedTab = F.tabBasic
         If F.lblMainAdapterStatus.Text <> "Connected" Then
             F.cmbMainComPort.Text = strPort
             F.cmdMainConnect.PerformClick()
