@@ -118,7 +118,6 @@ Public Class DeviceTests
                SetMode(F, "%xts5")
                F.txtHDMOD1SerialNo.Text = "54321"
                F.cmdHDMOD1_ApplySYS.PerformClick()
-               SetMode(F, "")
                Assert.Equal("Not Connected", F.lblMainAdapterStatus.Text)
                F.cmdMainConnect.PerformClick()
                Assert.Equal("000000054321", F.txtHDMOD1SerialNo.Text)

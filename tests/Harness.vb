@@ -14,6 +14,8 @@ Public Module Harness
     Public Const strPort As String = "/tmp/dvprobe-test-COM1"
     Public Device As ModulatorStub
     Private Window As Form
+    ' GUI mode, status and whether the engineering buttons show, as the program started.
+    Public AtStart As String
     Private Pair As Process
 
     Private Sub Start()
@@ -39,6 +41,8 @@ Public Module Harness
             Thread.Sleep(100)
         Loop
         Window = Application.OpenForms(0)
+        Window.Invoke(Sub() AtStart = String.Join(" ", DVProbe.strGUIMODE, DVProbe.My.Forms.MainForm.lblMainAdapterStatus.Text,
+                                                  DVProbe.My.Forms.MainForm.cmdHDMOD1_Reboot_Defaults.Visible, DVProbe.My.Forms.MainForm.cmdMainOpenLogForm.Visible))
     End Sub
 
     ''' <summary>Runs the steps on the UI thread with the program's own MainForm instance.</summary>
@@ -57,6 +61,13 @@ Public Module Harness
     Public Function Log() As TextBox
         Return DVProbe.My.Forms.LogForm.txtLogBox
     End Function
+
+    ''' <summary>Connects, then opens the About tab's Calibrate group in Full Access.</summary>
+    Public Sub ConnectOnCalibrate(ByVal F As DVProbe.MainForm)
+        Connect(F)
+        SetMode(F, "%xts5")
+        F.TabCtrl.SelectedTab = F.tabAbout
+    End Sub
 
     Public Sub SetMode(ByVal F As DVProbe.MainForm, ByVal strPassword As String)
         Dim D As New Dialog("OK", strPassword)

@@ -54,16 +54,13 @@ Public Class MaintenanceTests
                F.cmdHDMOD1_Reboot_Update.PerformClick()
                Assert.Contains(": 0200064500010000000003", Log.Text)
                Assert.Equal("Done", F.lblMainMSG.Text)
-               SetMode(F, "")
            End Sub)
     End Sub
 
     <Fact>
     Public Sub RegisterWrittenReadsBack()
         Ui(Sub(F)
-               Connect(F)
-               SetMode(F, "%xts5")
-               F.TabCtrl.SelectedTab = F.tabAbout
+               ConnectOnCalibrate(F)
                F.txtHDMOD1CalibrRegAddress.Text = "F800"
                F.txtHDMOD1CalibrRegValue.Text = "1234"
                F.cmdHDMOD1CalibrRegWrite.PerformClick()
@@ -71,17 +68,13 @@ Public Class MaintenanceTests
                F.cmdHDMOD1CalibrRegRead.PerformClick()
                Assert.Equal("1234", F.txtHDMOD1CalibrRegValue.Text)
                Assert.Equal(&H1234, Device.Registers(&HF800))
-               F.TabCtrl.SelectedTab = F.tabBasic
-               SetMode(F, "")
            End Sub)
     End Sub
 
     <Fact>
     Public Sub CalibrationApplyGetAndSteps()
         Ui(Sub(F)
-               Connect(F)
-               SetMode(F, "%xts5")
-               F.TabCtrl.SelectedTab = F.tabAbout
+               ConnectOnCalibrate(F)
                F.txtHDMOD1_DC_I.Text = "-16"
                F.cmdHDMOD1_DC_I_Apply.PerformClick()
                Assert.Equal(&H1F0, Device.Registers(&HF763))
@@ -97,25 +90,19 @@ Public Class MaintenanceTests
                Assert.Equal(31, Device.Registers(&HF754))
                F.cmdHDMOD1_Cx_Get.PerformClick()
                Assert.Equal({"643", "31", "639"}, {F.txtHDMOD1_C1.Text, F.txtHDMOD1_C2.Text, F.txtHDMOD1_C3.Text})
-               F.TabCtrl.SelectedTab = F.tabBasic
-               SetMode(F, "")
            End Sub)
     End Sub
 
     <Fact>
     Public Sub SineToneAndCofdmMode()
         Ui(Sub(F)
-               Connect(F)
-               SetMode(F, "%xts5")
-               F.TabCtrl.SelectedTab = F.tabAbout
+               ConnectOnCalibrate(F)
                F.cmdHDMOD1_SineMode.PerformClick()
                Assert.Equal(1, Device.Registers(&HF751))
                F.cmdHDMOD1_COFDMMode.PerformClick()
                Assert.Equal(0, Device.Registers(&HF751))
                Assert.Contains(": 0200009003", Log.Text)
                Assert.Equal("Done", F.lblMainMSG.Text)
-               F.TabCtrl.SelectedTab = F.tabBasic
-               SetMode(F, "")
            End Sub)
     End Sub
 
@@ -144,7 +131,6 @@ Public Class MaintenanceTests
                Assert.Contains("Resp2 = 230F00830000000000060000", Log.Text)
                Assert.DoesNotContain("Resp1", Log.Text)
                F.cmdMainDisconnect.PerformClick()
-               SetMode(F, "")
            End Sub)
     End Sub
 

@@ -13,6 +13,7 @@ Public Class StartTests
                Assert.Equal(12, F.cmbHDMOD1TxChannel.Items(7))
                Assert.Equal(21, F.cmbHDMOD1TxChannel.Items(8))
                Assert.Equal(69, F.cmbHDMOD1TxChannel.Items(56))
+               Assert.Equal("Customer Not Connected False False", AtStart)
            End Sub)
     End Sub
 

@@ -9,26 +9,20 @@ Public Class TableAndUpdateTests
     <Fact>
     Public Sub UploadTableSendsTheFileNumbers()
         Ui(Sub(F)
-               Connect(F)
-               SetMode(F, "%xts5")
-               F.TabCtrl.SelectedTab = F.tabAbout
+               ConnectOnCalibrate(F)
                F.cmdHDMOD1_Upload_Table_1.PerformClick()
                Assert.Equal("Done", F.lblMainMSG.Text)
                ' Header 1, 1, 1; row 1: 1, 10, -1; row 70: 70, 10, -70.
                Assert.Equal(852, Len(Device.shexTable))
                Assert.StartsWith("000100010001" & "0001000AFFFF", Device.shexTable)
                Assert.EndsWith("0046000AFFBA", Device.shexTable)
-               F.TabCtrl.SelectedTab = F.tabBasic
-               SetMode(F, "")
            End Sub)
     End Sub
 
     <Fact>
     Public Sub MalformedTableLineIsReportedAndNothingSent()
         Ui(Sub(F)
-               Connect(F)
-               SetMode(F, "%xts5")
-               F.TabCtrl.SelectedTab = F.tabAbout
+               ConnectOnCalibrate(F)
                Dim strProgramFolder As String = Environment.CurrentDirectory
                Dim Lines() As String = File.ReadAllLines("HDMOD1 Table 2.txt")
                Lines(4) = "Row04 00x4  0020  -004"
@@ -39,7 +33,6 @@ Public Class TableAndUpdateTests
                Environment.CurrentDirectory = strProgramFolder
                Assert.Contains("Table Error in line 5: Row04 00x4", D.Seen)
                Assert.DoesNotContain("Command to", Log.Text)
-               SetMode(F, "")
            End Sub)
     End Sub
 
