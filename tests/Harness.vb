@@ -13,9 +13,9 @@ Imports Xunit
 Public Module Harness
     Public Const strPort As String = "/tmp/dvprobe-test-COM1"
     Public Device As ModulatorStub
-    Private Window As Form
     ' GUI mode, status and whether the engineering buttons show, as the program started.
     Public AtStart As String
+    Private Window As Form
     Private Pair As Process
 
     Private Sub Start()
