@@ -119,20 +119,9 @@ Public Class ModulatorStub
             Case "40" : shexTx = shexData
             Case "41" : shexEncoder = shexData
             Case "42" : shexMux = shexData
-            Case "80"
-                Dim shexText As String = ""
-                For Each c As Char In strSWVersion
-                    shexText = shexText & Hex(Asc(c))
-                Next
-                Return shexCMD & shexText
+            Case "80" : Return shexCMD & AsciiHex(strSWVersion)
             Case "85"
-                If shexData = "" Then
-                    Dim shexText As String = ""
-                    For Each c As Char In strSerialNumber
-                        shexText = shexText & Hex(Asc(c))
-                    Next
-                    Return shexCMD & shexText
-                End If
+                If shexData = "" Then Return shexCMD & AsciiHex(strSerialNumber)
                 strSerialNumber = ""
                 For i As Integer = 1 To Len(shexData) Step 2
                     strSerialNumber = strSerialNumber & Chr(CInt("&H" & Mid(shexData, i, 2)))
@@ -152,6 +141,13 @@ Public Class ModulatorStub
         End Select
         ' 45 reboot, 82 reset and 90 set calibration need nothing stored.
         Return shexCMD & "00"
+    End Function
+
+    Private Shared Function AsciiHex(ByVal strText As String) As String
+        AsciiHex = ""
+        For Each c As Char In strText
+            AsciiHex = AsciiHex & Hex(Asc(c))
+        Next
     End Function
 
     Private Function ReadRegisters(ByVal shexData As String) As String
