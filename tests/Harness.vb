@@ -41,6 +41,10 @@ Public Module Harness
             Thread.Sleep(100)
         Loop
         Window = Application.OpenForms(0)
+        ' The window's handle can exist before its Load handler has run; that handler sets the status last.
+        Do Until CStr(Window.Invoke(Function() DVProbe.My.Forms.MainForm.lblMainAdapterStatus.Text)) <> ""
+            Thread.Sleep(100)
+        Loop
         Window.Invoke(Sub() AtStart = String.Join(" ", DVProbe.strGUIMODE, DVProbe.My.Forms.MainForm.lblMainAdapterStatus.Text,
                                                   DVProbe.My.Forms.MainForm.cmdHDMOD1_Reboot_Defaults.Visible, DVProbe.My.Forms.MainForm.cmdMainOpenLogForm.Visible))
     End Sub
