@@ -50,10 +50,11 @@ Public Class TableAndUpdateTests
                Assert.Equal("Not Connected", F.lblMainAdapterStatus.Text)
                Assert.StartsWith("SW Update Instructions", F.txtHDMOD1Messages.Text)
            End Sub)
-        Dim Started = Bootloaders()
-        Assert.NotEmpty(Started)
-        For Each P In Started
+        ' Shell does not wait for the new process to start.
+        Assert.True(Threading.SpinWait.SpinUntil(Function() Bootloaders().Any(), 10000))
+        For Each P In Bootloaders()
             P.Kill()
+            P.WaitForExit()
         Next
     End Sub
 
@@ -66,7 +67,7 @@ Public Class TableAndUpdateTests
                Assert.Contains("You are about to perform a SW update", D.Seen)
                Assert.Equal("Connected", F.lblMainAdapterStatus.Text)
            End Sub)
-        Assert.Empty(Bootloaders())
+        Assert.False(Threading.SpinWait.SpinUntil(Function() Bootloaders().Any(), 3000))
     End Sub
 
 End Class
