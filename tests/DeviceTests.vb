@@ -121,7 +121,6 @@ Public Class DeviceTests
                Assert.Equal("Not Connected", F.lblMainAdapterStatus.Text)
                F.cmdMainConnect.PerformClick()
                Assert.Equal("000000054321", F.txtHDMOD1SerialNo.Text)
-               Device.strSerialNumber = "000000012345"
            End Sub)
     End Sub
 

@@ -79,10 +79,11 @@ Public Module Harness
             .Invoke(F.lblMainAdapterStatus, New Object() {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Puts the stand-in back to its starting state, connects unless connected, clears the log.</summary>
+    ''' <summary>Puts the stand-in back to its starting state and numbers, connects unless connected, clears the log.</summary>
     Public Sub Connect(ByVal F As DVProbe.MainForm)
         Device.FactoryDefaults()
         Device.strSWVersion = "2.10"
+        Device.strSerialNumber = "000000012345"
         F.TabCtrl.SelectedTab = F.tabBasic
         If F.lblMainAdapterStatus.Text <> "Connected" Then
             F.cmbMainComPort.Text = strPort
