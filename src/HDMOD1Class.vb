@@ -1415,13 +1415,14 @@ ExitLabel:
                 strMessages = "Please Note!" & vbNewLine & "An invalid Modulation (constellation) has been aquired from the device."
         End Select
 
-        ' Only 00 (2k) and 01 (8k) are decoded here.
         intErrorCode = Int("&H" & Mid(shexResponse, 15, 2))
         Select Case intErrorCode
             Case 0
                 TxSettings.Mode = "2k"
             Case 1
                 TxSettings.Mode = "8k"
+            Case 2
+                TxSettings.Mode = "4k"
             Case Else
                 TxSettings.Mode = "Invalid"
         End Select
@@ -1454,8 +1455,8 @@ ExitLabel:
             Case 3
                 TxSettings.GuardInterval = "1/4"
             Case Else
-                TxSettings.CodeRate = "Invalid"
-                strMessages = "Please Note!" & vbNewLine & "An invalid Code Rate has been aquired from the device."
+                TxSettings.GuardInterval = "Invalid"
+                strMessages = "Please Note!" & vbNewLine & "An invalid Guard Interval has been aquired from the device."
         End Select
 
         '' No more arguments on response - Completed approproately

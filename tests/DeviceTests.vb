@@ -54,6 +54,32 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub TxMode4kReadsBack()
+        Ui(Sub(F)
+               Connect(F)
+               F.cmdHDMOD1_GetTx.PerformClick()
+               F.cmbHDMOD1Mode.Text = "4k"
+               F.cmdHDMOD1_ApplyTx.PerformClick()
+               F.cmbHDMOD1Mode.Text = "2k"
+               F.cmdHDMOD1_GetTx.PerformClick()
+               Assert.Equal("4k", F.cmbHDMOD1Mode.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InvalidGuardIntervalIsNamedOnTheNotesBoard()
+        Ui(Sub(F)
+               Connect(F)
+               Device.shexTx = Device.shexTx.Substring(0, 18) & "09" & Device.shexTx.Substring(20)
+               F.cmbHDMOD1CodeRate.Text = "1/2"
+               F.cmdHDMOD1_GetTx.PerformClick()
+               Assert.Contains("invalid Guard Interval", F.txtHDMOD1Messages.Text)
+               Assert.Equal("3/4", F.cmbHDMOD1CodeRate.Text)
+               Device.FactoryDefaults()
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EncoderSettingsGetAndApply()
         Ui(Sub(F)
                Connect(F)
