@@ -613,7 +613,7 @@ Module AuxModule
         Debug.Print(strLineText)
         ' Every report helper writes through here, so LogForm must exist.
         With LogForm.txtLogBox
-            .Text = .Text & strLineText & vbCrLf
+            .AppendText(strLineText & vbCrLf)
         End With
         ' Moving the caret to the end and scrolling keeps the newest line in view.
         LogForm.txtLogBox.SelectionStart = LogForm.txtLogBox.Text.Length

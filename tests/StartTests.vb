@@ -39,11 +39,25 @@ Public Class StartTests
     <Fact>
     Public Sub LogWindowOpensClearsAndCloses()
         Ui(Sub(F)
+               Connect(F)
                SetMode(F, "%xts5")
                F.cmdMainOpenLogForm.PerformClick()
                Assert.True(DVProbe.My.Forms.LogForm.Visible)
                Assert.False(F.cmdMainOpenLogForm.Enabled)
                Assert.True(F.cmdMainCloseLogForm.Enabled)
+               F.cmdHDMOD1_GetAll.PerformClick()
+           End Sub)
+        ' The log box takes the focus and scrolls while the window handles its messages, between these steps.
+        Ui(Sub(F) Log.Focus())
+        Ui(Sub(F)
+               ' Everything selected, the caret and the view at the end, as Ctrl+A leaves them.
+               Log.SelectionStart = 0
+               Log.SelectionLength = Log.TextLength
+               Log.ScrollToCaret()
+               Dim strBefore As String = Log.Text
+               F.cmdHDMOD1_GetSYS.PerformClick()
+               Assert.StartsWith(strBefore, Log.Text)
+               Assert.Contains("Command to " & strPort & ": 02000104", Log.Text.Substring(strBefore.Length))
                DVProbe.AuxModule.ReportLine("a line")
                Assert.Contains("a line", Log.Text)
                DVProbe.My.Forms.LogForm.cmdClearLog.PerformClick()
