@@ -34,15 +34,17 @@ Class AnyNumBase
 
         End Get
         Set(ByVal Value As String)
-            Dim liCounter, liTemInt, liStrLength As Integer
+            Dim liCounter, liStrLength As Integer
+            Dim liTemInt As Long
             liStrLength = Len(Value)
-            mlNumber = 0
+            liTemInt = 0
             ' Rightmost character has weight 2^0; "101" gives 1*4 + 0*2 + 1*1 = 5. An empty string
-            ' leaves 0.
+            ' leaves 0. A 32nd bit set gives the negative number, as the getter writes it.
             For liCounter = liStrLength To 1 Step -1
-                liTemInt = CInt(Mid(Value, liCounter, 1)) * (2 ^ (liStrLength - liCounter))
-                mlNumber = mlNumber + liTemInt
+                liTemInt = liTemInt + CInt(Mid(Value, liCounter, 1)) * (2 ^ (liStrLength - liCounter))
             Next
+            If liTemInt > Integer.MaxValue Then liTemInt = liTemInt - 4294967296
+            mlNumber = liTemInt
         End Set
     End Property
 
@@ -51,15 +53,18 @@ Class AnyNumBase
             HexNum = Hex(mlNumber)
         End Get
         Set(ByVal Value As String)
-            Dim liCounter, liTemInt, liStrLength As Integer
+            Dim liCounter, liStrLength As Integer
+            Dim liTemInt As Long
             liStrLength = Len(Value)
-            mlNumber = 0
+            liTemInt = 0
             ' Same right-to-left walk with powers of 16; "1F" gives 15*1 + 1*16 = 31. Lowercase
-            ' works because the chart upper-cases.
+            ' works because the chart upper-cases. A top digit of 8 or more in eight digits gives
+            ' the negative number, as the getter writes it: "FFFFFFFF" gives -1.
             For liCounter = liStrLength To 1 Step -1
-                liTemInt = HexToDecChart(Mid(Value, liCounter, 1)) * (16 ^ (liStrLength - liCounter))
-                mlNumber = mlNumber + liTemInt
+                liTemInt = liTemInt + HexToDecChart(Mid(Value, liCounter, 1)) * (16 ^ (liStrLength - liCounter))
             Next
+            If liTemInt > Integer.MaxValue Then liTemInt = liTemInt - 4294967296
+            mlNumber = liTemInt
         End Set
     End Property
 

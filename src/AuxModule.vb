@@ -235,11 +235,10 @@ Module AuxModule
         If lonStringLen = 0 Then Exit Function
         For intIndex = 1 To lonStringLen
             strSymbol = Mid(strData, intIndex, 1)
-            ' After the first position, a symbol equal to the first manifest character is
-            ' rejected, so for "Dec" a minus sign is allowed only first. This check applies only
-            ' to the exact spellings "Int" and "Dec".
+            ' After the first position, a plus or minus sign is rejected, so in "Int" and "Dec" a
+            ' sign is allowed only first.
             If InStr(1, strManifest, strSymbol) = 0 Or _
-               ((strModeN = "Int" Or strModeN = "Dec") And (InStr(1, strManifest, strSymbol) = 1 And intIndex > 1)) Then
+               ((UCase(strModeN) = "INT" Or UCase(strModeN) = "DEC") And (InStr(1, "+-", strSymbol) > 0 And intIndex > 1)) Then
                 intReturnFlag = False
                 If MsgEN Then UserErrMSG("Invalid Entry")
                 Exit Function
@@ -279,7 +278,7 @@ Module AuxModule
                     CheckNumericControl = False
                     Exit Function
                 Else
-                    strManifest = "-01234567890"
+                    strManifest = IIf(strModeN = "Dec", "-01234567890.,", "-01234567890")
                 End If
             Case "IntNoSign"
                 'Only Decimal digits are allowed in Integer Numbers
@@ -418,14 +417,13 @@ Module AuxModule
                 ' Any format other than -1, 0 or 100 adds nothing, leaving the result "".
                 Select Case intFormat
                     Case -1
-                        ' Codes below &H10 give a single digit, so the output is not always two
-                        ' digits per character.
-                        ChangeStringToASCII = ChangeStringToASCII & Hex(Asc(strChar))
+                        ' Codes below &H10 get a leading zero, so every character gives two digits.
+                        ChangeStringToASCII = ChangeStringToASCII & FormatHexInBytes(Hex(Asc(strChar)))
                     Case 0
                         ChangeStringToASCII = ChangeStringToASCII & Asc(strChar).ToString
                     Case 100
                         ' Each code is followed by "00" as its second byte, e.g. "A" gives "4100".
-                        ChangeStringToASCII = ChangeStringToASCII & Hex(Asc(strChar)) & "00"
+                        ChangeStringToASCII = ChangeStringToASCII & FormatHexInBytes(Hex(Asc(strChar))) & "00"
                 End Select
             Next i
         Else
@@ -475,6 +473,7 @@ Module AuxModule
 
         objReader = My.Computer.FileSystem.OpenTextFileReader(strCalibreFileName)
         objWrite = My.Computer.FileSystem.OpenTextFileWriter(strDVGUIFileName, False)
+        Try
         Do While objReader.EndOfStream <> True
             ' Input file is an unformated file converted from an SPS file. It em
             str1 = objReader.ReadLine
@@ -502,9 +501,12 @@ Module AuxModule
                 objWrite.WriteLine(strData)
             End If
         Loop
-        objReader.Close()
-        objWrite.Close()
+        Finally
+            objReader.Close()
+            objWrite.Close()
+        End Try
         MsgBox("Change Format Completed")
+        ChangeFileFormat = True
     End Function
 
     Public Function TwoComplByteToDec(ByVal strTwoComplByte As String) As Integer
@@ -561,8 +563,8 @@ Module AuxModule
     End Function
 
     Public Function GetOpenFile(ByVal strFilter As String) As String
-        ' Static keeps the last returned file name between calls. A cancelled dialog returns "",
-        ' and the next call opens on the Desktop.
+        ' Static keeps the folder of the last returned file between calls. A cancelled dialog
+        ' returns "", and the next call opens on the Desktop.
         Static strLastPath As String
         Dim file As New OpenFileDialog
         'Initialize with previous path
@@ -581,6 +583,7 @@ Module AuxModule
         file.ValidateNames = True
         file.ShowDialog()
         strLastPath = file.FileName
+        If strLastPath <> "" Then strLastPath = System.IO.Path.GetDirectoryName(strLastPath)
         Return file.FileName
     End Function
 

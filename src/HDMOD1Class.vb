@@ -733,6 +733,8 @@ ExitLabel:
             Case "Enable"
                 shXX_SubCommand = "01"
             Case Else
+                ' The device's own byte, as read above, is written back unchanged.
+                shXX_SubCommand = Mid(shexCommand, 83, 2)
                 TSSettings.Details = "Unknown LCN status"
         End Select
         shexCommand = ReplaceBytesInshexString(shexCommand, shXX_SubCommand, 41)
@@ -750,7 +752,8 @@ ExitLabel:
             Case "New Zealand"
                 shXX_SubCommand = "00000027"
             Case Else
-                TSSettings.Details = "Unknown LCN Provider " & shXX_SubCommand
+                shXX_SubCommand = Mid(shexCommand, 237, 8)
+                TSSettings.Details = "Unknown LCN Provider " & TSSettings2Apply.LCNProvider
         End Select
         ' The LCN provider is a 4-byte code at byte 118. The names here must match those decoded
         ' in GetTSSettings, or a read-back shows "Unknown".
@@ -1013,7 +1016,7 @@ ExitLabel:
             Case 2
                 MediaSettings.AudioMode = "MPEG2"
             Case Else
-                MediaSettings.HDCP_EN = 0
+                MediaSettings.AudioMode = "Invalid"
                 MsgBox("Not a valid Audio Mode returned")
         End Select
 
@@ -1585,7 +1588,7 @@ ExitLabel:
             GoTo ExitLabel
         End If
 
-        intErrorCode = Int("&H" & Left(shexResponse, 1))
+        intErrorCode = Int("&H" & shexResponse)
         blnError = (intErrorCode > 0)
         If blnError Then
             ReportLine("Error! Return Code = " & intErrorCode)

@@ -207,7 +207,7 @@ Partial Public Class MainForm
             lblAboutModel2.Text = "Single HD Digital Modulator"
             lblAboutModel3.Text = "HDMI or CVBS + R/L Input to DVB-T (COFDM)"
 
-        ElseIf SelCompany = strCompany Then
+        ElseIf SelCompany = "PELROMEX" Then
 
             strFormTitle = strCompany
             strAboutComments = "www.partner-seven.example"
@@ -529,7 +529,7 @@ out:
         ' engineering controls that were unlocked.
         Res = InputBox("Please Enter Password.")
 
-        If Res = "%xts5" Then
+        If Res = My.Settings.FullAccessPassword Then
             strGUIMODE = "Full Access"
         Else
             strGUIMODE = "Customer"

@@ -431,6 +431,8 @@ CommErr:
         If CheckAdapter() = False Then Exit Sub
         '-------------------------------------
 
+        ' A failure left from an earlier single read must not skip this run.
+        booGlobalError = False
         If booGlobalError = False Then cmdHDMOD1_GetTx_Click(sender, e)
         If booGlobalError = False Then cmdHDMOD1_GetMedia_Click(sender, e)
         If booGlobalError = False Then cmdHDMOD1_GetTS_Click(sender, e)
@@ -588,7 +590,7 @@ CommErr:
         On Error Resume Next
         ' Shell returns the new process ID without waiting (Wait is False). A nonzero value means
         ' only that the program started.
-        intReturnCode = Shell(strBootloaderPathName, AppWinStyle.Hide, False)
+        intReturnCode = Shell(strBootloaderPathName, AppWinStyle.NormalFocus, False)
         If intReturnCode = 0 Then
             MsgBox("The PIC32 Bootloader Application (PIC32UBL.exe) was not found!" + ControlChars.NewLine + "Please make sure that this file exists in the same folded with the main application.", MsgBoxStyle.Critical)
         End If

@@ -130,6 +130,9 @@ L0:
                 intData = intData + Int(cmbHDMOD1_Cx_Step.Text)
         End Select
 
+        ' The register holds -FullScale to FullScale-1, as the Get handler reads it back.
+        If intData >= intFullScale Then intData = intFullScale - 1
+        If intData < -intFullScale Then intData = -intFullScale
         If intData >= 0 Then
             strCalibData = FormatRegister(Hex(intData), "Hex", 2)
         Else
@@ -232,7 +235,7 @@ L0:
         On Error GoTo FileNotFound
         iFile = My.Computer.FileSystem.OpenTextFileReader(strFileName)
         ' A table is exactly 72 lines of 22 characters: a header, 70 data lines and an end marker.
-        ' More lines or any other line length is rejected.
+        ' More or fewer lines, or any other line length, is rejected.
         Do While iFile.EndOfStream = False
             strLine = iFile.ReadLine()
             intCounter = intCounter + 1
@@ -277,6 +280,8 @@ L0:
                            TwoComplDec2Word(intRF3)
             End If
         Loop
+        ' A table that ends before its 72nd line has no end marker.
+        If intCounter < 72 Then GoTo TableError
         iFile.Close()
 
         If Not HDMOD1.UpLoadTable(strWord) Then GoTo L0

@@ -88,9 +88,9 @@ L0:
             Case ""     ' reading as Bytes
                 SerialDataIn.Initialize()
 
-                ' Takes only the bytes already received, without waiting, and appends them as hex
-                ' text.
-                k = UART.BytesToRead
+                ' Takes only the bytes already received, without waiting, at most what the buffer
+                ' holds, and appends them as hex text. The rest stays for the next read.
+                k = Math.Min(UART.BytesToRead, SerialDataIn.Length)
                 If k > 0 Then UART.Read(SerialDataIn, 0, k)
                 For l = 0 To k - 1
                     strData = strData & FormatHexInBytes(Hex(SerialDataIn(l)))

@@ -68,6 +68,11 @@ Public Class MaintenanceTests
                F.cmdHDMOD1CalibrRegRead.PerformClick()
                Assert.Equal("1234", F.txtHDMOD1CalibrRegValue.Text)
                Assert.Equal(&H1234, Device.Registers(&HF800))
+               ' A refused write, with a result code below 10 hex, fails.
+               Device.shexRegisterWriteResult = "01"
+               F.cmdHDMOD1CalibrRegWrite.PerformClick()
+               Device.shexRegisterWriteResult = "00"
+               Assert.Equal("Failed", F.lblMainMSG.Text)
            End Sub)
     End Sub
 
@@ -84,6 +89,10 @@ Public Class MaintenanceTests
                F.cmbHDMOD1_DC_Step.Text = "5"
                F.cmdHDMOD1_DC_I_Up.PerformClick()
                Assert.Equal(&H1F5, Device.Registers(&HF763))
+               ' A step past full scale stops at the largest value.
+               F.txtHDMOD1_DC_I.Text = "254"
+               F.cmdHDMOD1_DC_I_Up.PerformClick()
+               Assert.Equal({"255", "255"}, {F.txtHDMOD1_DC_I.Text, CStr(Device.Registers(&HF763))})
                F.cmbHDMOD1_Cx_Step.Text = "10"
                F.txtHDMOD1_C2.Text = "41"
                F.cmdHDMOD1_C2_Down.PerformClick()

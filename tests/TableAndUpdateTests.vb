@@ -26,12 +26,18 @@ Public Class TableAndUpdateTests
                Dim strProgramFolder As String = Environment.CurrentDirectory
                Dim Lines() As String = File.ReadAllLines("HDMOD1 Table 2.txt")
                Lines(4) = "Row04 00x4  0020  -004"
+               Dim ShortTable() As String = File.ReadAllLines("HDMOD1 Table 3.txt").Take(10).ToArray()
                Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "dvprobe-tables")).FullName
                File.WriteAllLines("HDMOD1 Table 2.txt", Lines)
+               File.WriteAllLines("HDMOD1 Table 3.txt", ShortTable)
                Dim D As New Dialog("OK")
                F.cmdHDMOD1_Upload_Table_2.PerformClick()
+               ' A table that ends early, without its end marker.
+               Dim D3 As New Dialog("OK")
+               F.cmdHDMOD1_Upload_Table_3.PerformClick()
                Environment.CurrentDirectory = strProgramFolder
                Assert.Contains("Table Error in line 5: Row04 00x4", D.Seen)
+               Assert.Contains("Table Error in line 10: Row09", D3.Seen)
                Assert.DoesNotContain("Command to", Log.Text)
            End Sub)
     End Sub

@@ -43,6 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("%xts5")>  _
+        Public ReadOnly Property FullAccessPassword() As String
+            Get
+                Return CType(Me("FullAccessPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

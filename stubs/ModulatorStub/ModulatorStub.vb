@@ -17,6 +17,8 @@ Public Class ModulatorStub
     Public strSWVersion As String = "2.10"
     Public strSerialNumber As String = "000000012345"
     Public shexTable As String = ""
+    ' The one-byte result of a register write; a test sets a nonzero code for a refused write.
+    Public shexRegisterWriteResult As String = "00"
     ' Modulator registers by address; C1 to C3 at F752, F754 and F756.
     Public Registers As New Dictionary(Of Integer, Integer)
 
@@ -128,6 +130,7 @@ Public Class ModulatorStub
                 Next
             Case "03" : Return shexCMD & ReadRegisters(shexData)
             Case "43"
+                If shexRegisterWriteResult <> "00" Then Return shexCMD & shexRegisterWriteResult
                 ' 6 zero bytes, the 4-byte address, the length, then each 2-byte value low byte first.
                 Dim intAddress As Integer = CInt("&H" & Mid(shexData, 13, 8))
                 For i As Integer = 0 To CInt("&H" & Mid(shexData, 21, 2)) \ 2 - 1
