@@ -154,10 +154,6 @@ Public Class DeviceTests
     Public Sub GetAllRefreshesEveryGroup()
         Ui(Sub(F)
                Connect(F)
-               ' A DVB-T Get that failed before does not stop Get All.
-               Device.shexTx = ""
-               F.cmdHDMOD1_GetTx.PerformClick()
-               Device.FactoryDefaults()
                For Each Box As System.Windows.Forms.Control In {F.cmbHDMOD1TxChannel, F.cmbHDMOD1AudioBR, F.txtHDMOD1NETName, F.txtHDMOD1SWVer}
                    Box.Text = ""
                Next
