@@ -11,24 +11,14 @@ Public Class DVBLOCKClass
         Dim strResponse As String = ""
         Dim strResponseStream As String = ""
         Dim intIndex As Integer
-        Dim bytS As Byte = 0
         Dim lonRespDataLen As Long = 0
-        Dim bytB As Byte = 0
         Dim intRetVal As Integer
-        Dim strSpecialMode As String
         Dim strStdCommandLen As String
         Dim strStdCommand As String
-        Dim lonRetVal As Long
-        Dim strAdapterState As String = ""
         Dim UARTBuffer As String
-        Dim strData As String = ""
-        Dim ADOBuffer() As Byte
-        Dim strReturnedStr As String = ""
         Dim booRetVal As Boolean = False
         Dim strRWFlag As String
-        Dim intLoopCount As Integer
         Dim intIndex2 As Integer
-        Dim intAccessFrequency As Integer
         Const ERR_RESP_BLOCK_TOO_SHORT As Integer = 4
         Const ERR_RESP_WRONG_SOP_FIELD As Integer = 1
         Const ERR_RESP_DATALEN_FIELD_MISMATCH As Integer = 5
@@ -173,9 +163,9 @@ Public Class DVBLOCKClass
 
                                 Continue Do
 
-                            ' Codes 4 and 5 mean the frame is not complete yet, so keep reading
-                            ' into the same buffer.
-                            Case 4, 5
+                            ' A short frame or a data length beyond what arrived means the frame is
+                            ' not complete yet, so keep reading into the same buffer.
+                            Case ERR_RESP_BLOCK_TOO_SHORT, ERR_RESP_DATALEN_FIELD_MISMATCH
 
                                 ReportLine("Response Loop Delay for Serial Targets = " & DVCommParam.DVBLOCKResponseLoopDelaySerial & "msec")
                                 InsertDelay(DVCommParam.DVBLOCKResponseLoopDelaySerial)
@@ -237,10 +227,7 @@ UART_COMM_ERROR:
 
         Dim strRespCMD As String = ""
         Dim booFlag As Boolean
-        Dim strRespFlag As String
         Dim SOP As String
-        Dim DataLen As Long
-        Dim Data As String
         Dim EOP As String
         Dim lonRespStreamLength As Long
         Dim lonRespDataStreamLength As Long

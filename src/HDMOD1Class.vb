@@ -177,8 +177,6 @@ Public Class HDMOD1Class
     Public Function SetAdapter38400() As Boolean
         On Error GoTo ErrorHandler
 
-        Dim blnError As Boolean
-
         ' And does not short-circuit, so all three UART calls run even when one fails. The port is
         ' set to 38400 baud, 8 data bits, one stop bit and no parity. Any exception lands in
         ' ErrorHandler and returns False.
@@ -190,8 +188,6 @@ ErrorHandler:
 
     Public Function SetAdapter() As Boolean
         On Error GoTo ErrorHandler
-
-        Dim blnError As Boolean
 
         ' Same sequence as SetAdapter38400, but at intBaudRate.
         Return UARTDriver.EnableUART(False) And UARTDriver.SetUART(strComPortName, intBaudRate, 8, StopBits.One, Parity.None) And UARTDriver.EnableUART(True)
@@ -304,12 +300,10 @@ ExitLabel:
         Dim intResponseDelay As Integer
 
         Dim shexRebootMode As String
-        Dim shexBlockCommand As String = ""
         Dim shexBlockResponse As String = ""
         Dim shexBlockArgs As String = ""
 
         ReportAction("Reboot " & intRebootMode)
-        Dim strCommand As String
         ' The mode becomes one byte inside a 6-byte argument block. Example: mode 2 gives "00" &
         ' "02" & "00000000" = "000200000000".
         shexRebootMode = FormatRegister(Hex(intRebootMode), "Hex", 1)
@@ -328,8 +322,7 @@ ExitLabel:
             Case 2
                 intResponseDelay = RebootResponseDelay2
             Case Else
-                strCommand = "Invalid Reboot Mode"
-                AppErrMSG(strCommand)
+                AppErrMSG("Invalid Reboot Mode")
         End Select
         InsertDelay(intResponseDelay)
 
@@ -570,7 +563,6 @@ ExitLabel:
 
         Dim shXX_SubCommand As String
         Dim shXX_Argument As String
-        Dim shXX_MessageBody As String
 
         Dim shnNETName As String
         Dim lngNameLength As Integer
@@ -578,10 +570,6 @@ ExitLabel:
         Dim intExtraChars As Integer
         Dim shnServiceName As String
         Dim shnProviderName As String
-
-        Dim lngFillLength3 As Integer
-        Dim lngFillLength2 As Integer
-        Dim lngFillLength1 As Integer
 
         ' All inputs are checked before any device traffic, and each failure adds one line to
         ' strMessage. In the range checks below, blnError is reused as a "value is valid" flag
@@ -1035,7 +1023,6 @@ ExitLabel:
     Public Function ApplyMediaSettings() As Boolean
 
         Dim blnError As Boolean
-        Dim strCommand As String
         Dim shexCommand As String = ""
         Dim shexResponse As String = ""
         Dim shexSubCommand As String
@@ -1156,7 +1143,6 @@ ExitLabel:
     Public Function ApplyTxSettings() As Boolean
 
         Dim blnError As Boolean
-        Dim strCommand As String
         Dim shexCommand As String = ""
         Dim shexResponse As String = ""
         Dim shexSubCommand As String

@@ -35,11 +35,9 @@ Partial Public Class MainForm
             cmbHDMOD1TxChannel.Items.Add(i)
         Next
 
-        Dim SelCompany As String
-        SelCompany = strCompany
         ' Any company other than the production build starts in Customer mode. The password prompt
         ' on the status label can change this later.
-        If SelCompany = "MIRONO Production" Then strGUIMODE = "Full Access" Else strGUIMODE = "Customer"
+        If strCompany = "MIRONO Production" Then strGUIMODE = "Full Access" Else strGUIMODE = "Customer"
 
         ' Must follow the mode assignment above; ManageGUIMode reads strGUIMODE and does nothing
         ' for an unknown value.
@@ -51,8 +49,7 @@ Partial Public Class MainForm
         ' twice per tick.
         AddHandler MonitorTimer.Tick, AddressOf MonitorTimerEvent
 
-        SelCompany = strCompany
-        If SelCompany = "MIRONO Production" Then
+        If strCompany = "MIRONO Production" Then
 
             strFormTitle = "Mirono. For Internal Use Only!"
             strAboutComments = "www.maker.example"
@@ -65,7 +62,7 @@ Partial Public Class MainForm
 
             lblHDMOD1_LeftLabel.Visible = True
 
-        ElseIf SelCompany = "MIRONO" Then
+        ElseIf strCompany = "MIRONO" Then
 
             strFormTitle = "Mirono"
             strAboutComments = "www.maker.example"
@@ -81,7 +78,7 @@ Partial Public Class MainForm
             ' quarter turn.
             picboxLogo1.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "WELROLOR" Then
+        ElseIf strCompany = "WELROLOR" Then
 
             strFormTitle = "WELROLOR"
             strAboutComments = "www.partner-one.example"
@@ -95,7 +92,7 @@ Partial Public Class MainForm
             picboxLogo2.Visible = True
             picboxLogo2.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "DORMETRO" Then
+        ElseIf strCompany = "DORMETRO" Then
 
             strFormTitle = "DORMETRO"
             strAboutComments = "www.partner-two.example"
@@ -109,7 +106,7 @@ Partial Public Class MainForm
             picboxLogo3.Visible = True
             picboxLogo3.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "VISION" Then
+        ElseIf strCompany = "VISION" Then
 
             strFormTitle = "NORVID"
             strAboutComments = "www.partner-three.example"
@@ -123,7 +120,7 @@ Partial Public Class MainForm
             picboxLogo4.Visible = True
             picboxLogo4.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "TALRADEX" Then
+        ElseIf strCompany = "TALRADEX" Then
 
             strFormTitle = "TALRADEX"
             strAboutComments = "www.partner-four.example"
@@ -137,7 +134,7 @@ Partial Public Class MainForm
             picboxLogo5.Visible = True
             picboxLogo5.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "WELROLOR" Then
+        ElseIf strCompany = "WELROLOR" Then
 
             strFormTitle = "WELROLOR"
             strAboutComments = "www.partner-five.example"
@@ -190,7 +187,7 @@ Partial Public Class MainForm
             strDone = "Fatto"
             strWait = "Attendere prego"
             strFailed = "Non riuscito"
-        ElseIf SelCompany = "CALVODEX" Then
+        ElseIf strCompany = "CALVODEX" Then
 
             strFormTitle = "CALVODEX"
             strAboutComments = "www.partner-six.example"
@@ -207,7 +204,7 @@ Partial Public Class MainForm
             lblAboutModel2.Text = "Single HD Digital Modulator"
             lblAboutModel3.Text = "HDMI or CVBS + R/L Input to DVB-T (COFDM)"
 
-        ElseIf SelCompany = "PELROMEX" Then
+        ElseIf strCompany = "PELROMEX" Then
 
             strFormTitle = strCompany
             strAboutComments = "www.partner-seven.example"
@@ -221,7 +218,7 @@ Partial Public Class MainForm
             picboxLogo8.Visible = True
             picboxLogo8.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "CYVOMEX" Then
+        ElseIf strCompany = "CYVOMEX" Then
 
             strFormTitle = "CYVOMEX"
             strAboutComments = "www.partner-eight.example"
@@ -235,7 +232,7 @@ Partial Public Class MainForm
             picboxLogo9.Visible = True
             picboxLogo9.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "NEUTRAL" Then
+        ElseIf strCompany = "NEUTRAL" Then
 
             strFormTitle = "HD Modulator GUI"
             strAboutComments = ""
@@ -246,7 +243,7 @@ Partial Public Class MainForm
             colButtonTextColor = Color.Black
             colAboutBackColor = Color.CornflowerBlue
 
-        ElseIf SelCompany = "ZENVAREL" Then
+        ElseIf strCompany = "ZENVAREL" Then
 
             strFormTitle = "ZENVAREL"
             strAboutComments = "www.partner-nine.example"
@@ -260,7 +257,7 @@ Partial Public Class MainForm
             picboxLogo10.Visible = True
             picboxLogo10.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
 
-        ElseIf SelCompany = "Space TV" Then
+        ElseIf strCompany = "Space TV" Then
 
             strFormTitle = "Orbit Media"
             strAboutComments = "www.partner-ten.example"
@@ -375,8 +372,6 @@ Partial Public Class MainForm
 
             ManageCommControls(False)
 
-            Dim SelCompany As String
-            SelCompany = strCompany
             ' Reading all settings right after connecting fills the form from the device.
             cmdHDMOD1_GetAll_Click(sender, e)
 

@@ -622,8 +622,6 @@ CommErr:
 
     Private Sub cmdHDMOD1CalibrRegWrite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1CalibrRegWrite.Click
 
-        Dim strValue As String = ""
-
         '-------------------------------------
         If CheckAdapter() = False Then Exit Sub
         '-------------------------------------

@@ -10,7 +10,6 @@ Partial Public Class MainForm
         Dim cmdButton As Button
         Dim intFullScale As Integer, intRegData As Integer
         Dim strCalibRegister As String, strCalibData As String
-        Dim strHexData As String = ""
         Dim strButtonName As String
         strCalibData = ""
 
@@ -50,7 +49,7 @@ Partial Public Class MainForm
         ' DC I, raw 1F0 hex = 496 becomes 496 - 512 = -16.
         If intRegData >= intFullScale Then intRegData = intRegData - (2 * intFullScale)
 
-        Select Case cmdButton.Name
+        Select Case strButtonName
             Case "cmdHDMOD1_DC_I_Get"
                 txtHDMOD1_DC_I.Text = CStr(intRegData)
             Case "cmdHDMOD1_DC_Q_Get"
@@ -81,9 +80,7 @@ L0:
         Dim cmdButton As Button
         Dim intFullScale As Integer, intData As Integer
         Dim strCalibRegister As String, strCalibData As String
-        Dim strHexData As String = ""
-        Dim strButtonName As String, strUpDownButton As String, strNameLastTwoLetters As String
-        Dim strSender As String
+        Dim strButtonName As String
 
         If Not CheckAdapter() Then Exit Sub
 
@@ -117,9 +114,8 @@ L0:
         End Select
 
         'Increment or decrement in steps or apply value on the UI
-        strUpDownButton = cmdButton.Name
         ' Apply buttons match no case here, so the typed value is written unchanged.
-        Select Case strUpDownButton
+        Select Case strButtonName
             Case "cmdHDMOD1_DC_I_Down", "cmdHDMOD1_DC_Q_Down"
                 intData = intData - Int(cmbHDMOD1_DC_Step.Text)
             Case "cmdHDMOD1_DC_I_Up", "cmdHDMOD1_DC_Q_Up"
@@ -142,10 +138,9 @@ L0:
         End If
 
         'Update UI before write to register is attempted.
-        strSender = cmdButton.Name
         ' The text box takes the new value even if the write below fails. A further Up or Down
         ' click then steps from the displayed value, not from the register.
-        Select Case strSender
+        Select Case strButtonName
             Case "cmdHDMOD1_DC_I_Apply", "cmdHDMOD1_DC_I_Down", "cmdHDMOD1_DC_I_Up"
                 txtHDMOD1_DC_I.Text = CStr(intData)
             Case "cmdHDMOD1_DC_Q_Apply", "cmdHDMOD1_DC_Q_Down", "cmdHDMOD1_DC_Q_Up"

@@ -1,4 +1,3 @@
-Imports DVProbe.globals
 Imports System.IO.Ports
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
