@@ -203,8 +203,8 @@ Module AuxModule
         Dim intIndex As Short
         Dim strSymbol As String
         Dim lonStringLen As Long
-        Dim intReturnFlag As Boolean
-        intReturnFlag = False
+        Dim booReturnFlag As Boolean
+        booReturnFlag = False
         '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         Select Case strModeN
             Case "Bin", "bin", "BIN"
@@ -239,13 +239,13 @@ Module AuxModule
             ' sign is allowed only first.
             If InStr(1, strManifest, strSymbol) = 0 Or _
                ((UCase(strModeN) = "INT" Or UCase(strModeN) = "DEC") And (InStr(1, "+-", strSymbol) > 0 And intIndex > 1)) Then
-                intReturnFlag = False
+                booReturnFlag = False
                 If MsgEN Then UserErrMSG("Invalid Entry")
                 Exit Function
             End If
         Next intIndex
-        intReturnFlag = True
-        Return intReturnFlag
+        booReturnFlag = True
+        Return booReturnFlag
     End Function
 
     Public Function CheckNumericControl(ByRef NC As TextBox, ByRef strModeN As String, ByRef MsgEN As Boolean) As Boolean
@@ -316,12 +316,12 @@ Module AuxModule
     Public Function FormatHexInBytes(ByVal HexValue As String) As String
         'Formats a string containing an Hexadecimal Number N with an even number of characters
         Dim lonHexLen As Long
-        Dim intchar As Single
+        Dim sglHalfLength As Single
         lonHexLen = Len(HexValue)
         If lonHexLen = 0 Then Return ""
-        intchar = lonHexLen / 2
+        sglHalfLength = lonHexLen / 2
         ' Odd-length input gets one leading zero, e.g. "abc" returns "0ABC".
-        If intchar > Int(intchar) Then HexValue = "0" & HexValue
+        If sglHalfLength > Int(sglHalfLength) Then HexValue = "0" & HexValue
         Return UCase(HexValue)
 
     End Function
@@ -359,21 +359,21 @@ Module AuxModule
         ' For example, clearing bit 5 of "1F0" gives SeqPos 2, digit "F" and sub-bit 1, so the
         ' result is "1D0".
         SeqPos = Fix(intBitWeight / 4 + 1)
-        Dim lngPosition As Integer = lonStringLen - SeqPos + 1
-        Dim lngSubBitPos As Integer = intBitWeight Mod 4
+        Dim intPosition As Integer = lonStringLen - SeqPos + 1
+        Dim intSubBitPos As Integer = intBitWeight Mod 4
         ' intBitWeight must address a digit inside strValue. A position left of the first digit
         ' makes Mid throw.
-        SubSeq = CType("&H" & Mid(strValue, lngPosition, 1), Byte)
+        SubSeq = CType("&H" & Mid(strValue, intPosition, 1), Byte)
 
-        LH = Left(strValue, lngPosition - 1)
+        LH = Left(strValue, intPosition - 1)
         LM = Right(strValue, SeqPos - 1)
         Dim strNewMidDigit As String
         Select Case intBitValue
             Case 0
-                strNewMidDigit = Hex(SubSeq And (Not (1 << (lngSubBitPos))))
+                strNewMidDigit = Hex(SubSeq And (Not (1 << (intSubBitPos))))
 
             Case Else
-                strNewMidDigit = Hex(SubSeq Or 1 << (lngSubBitPos))
+                strNewMidDigit = Hex(SubSeq Or 1 << (intSubBitPos))
         End Select
         Return LH & strNewMidDigit & LM
     End Function

@@ -15,7 +15,7 @@ Public Class HDMOD1Class
     Private Const ApplyTxResponseDelay = 5000
     Private Const ApplyMediaResponseDelay = 5000
     Private Const ApplyTSResponseDelay = 5000
-    Private Const ApplySNResponseDealy = 200
+    Private Const ApplySNResponseDelay = 200
     Private Const ApplyCalibrationResponseDelay = 200
 
     ''' <summary>
@@ -115,7 +115,7 @@ Public Class HDMOD1Class
     Public TSSettings2Apply As New TSSettings_Struct
     Public SYSSettings As New SYSSettings_Struct
 
-    Public CalibrSetings As Calibration_Struct
+    Public CalibrSettings As Calibration_Struct
     ''' <summary>
     ''' Starts both copies of every settings block with zero numbers and empty strings.
     ''' </summary>
@@ -508,29 +508,29 @@ ExitLabel:
         Dim shexCommand As String = ""
         Dim shexResponse As String = ""
 
-        Dim shexSerialNumberer As String = ChangeStringToASCII(SYSSettings.SerialNumber, -1)
+        Dim shexSerialNumber As String = ChangeStringToASCII(SYSSettings.SerialNumber, -1)
 
         ' Left-pads with "30", the ASCII code of '0', until there are at least 24 hex characters,
         ' i.e. 12 bytes. Example: if "123" encodes as "313233", nine pads make the text
         ' "000000000123".
-        Do Until Len(shexSerialNumberer) > 23
-            shexSerialNumberer = "30" & shexSerialNumberer
+        Do Until Len(shexSerialNumber) > 23
+            shexSerialNumber = "30" & shexSerialNumber
         Loop
-        shexSerialNumberer = FormatRegister(shexSerialNumberer, "Hex", 12)
+        shexSerialNumber = FormatRegister(shexSerialNumber, "Hex", 12)
 
         ReportAction("Apply the Serial Number")
 
         ' Apply commands send their data with -1. After a wait, a second call with empty arguments
         ' and 100 collects the result. This send, wait, poll pattern is used by every apply
         ' command here.
-        blnError = Not DeviceAccess("85", shexSerialNumberer, shexResponse, -1)
+        blnError = Not DeviceAccess("85", shexSerialNumber, shexResponse, -1)
         If blnError Then GoTo ExitLabel
 
-        InsertDelay(ApplySNResponseDealy)
+        InsertDelay(ApplySNResponseDelay)
 
-        shexSerialNumberer = ""
+        shexSerialNumber = ""
         shexResponse = ""
-        blnError = Not DeviceAccess("85", shexSerialNumberer, shexResponse, 100)
+        blnError = Not DeviceAccess("85", shexSerialNumber, shexResponse, 100)
         If blnError Then GoTo ExitLabel
 
         Return True
@@ -565,7 +565,7 @@ ExitLabel:
         Dim shXX_Argument As String
 
         Dim shnNETName As String
-        Dim lngNameLength As Integer
+        Dim intNameLength As Integer
         Dim Count As Integer
         Dim intExtraChars As Integer
         Dim shnServiceName As String
@@ -765,13 +765,13 @@ ExitLabel:
         ' bytes from byte 44. This keeps the block length, and GetTSSettings reads the same 64
         ' characters from position 89. An encoded name longer than 64 characters stops the
         ' function before anything is sent.
-        lngNameLength = Len(shnServiceName)
-        If lngNameLength > 64 Then
+        intNameLength = Len(shnServiceName)
+        If intNameLength > 64 Then
             strMessage = "Program Name too Long"
             AppErrMSG(strMessage)
             Exit Function
         End If
-        intExtraChars = 64 - lngNameLength
+        intExtraChars = 64 - intNameLength
         For Count = 1 To intExtraChars
             shnServiceName = shnServiceName & "0"
         Next
@@ -779,13 +779,13 @@ ExitLabel:
 
         '' Fill in ProviderName
         shnProviderName = ChangeStringToASCII(TSSettings2Apply.ProviderName, 100)
-        lngNameLength = Len(shnProviderName)
-        If lngNameLength > 64 Then
+        intNameLength = Len(shnProviderName)
+        If intNameLength > 64 Then
             strMessage = "Provider Name too Long"
             AppErrMSG(strMessage)
             Exit Function
         End If
-        intExtraChars = 64 - lngNameLength
+        intExtraChars = 64 - intNameLength
         For Count = 1 To intExtraChars
             shnProviderName = shnProviderName & "0"
         Next
@@ -793,13 +793,13 @@ ExitLabel:
 
         '' Fill In Network Name
         shnNETName = ChangeStringToASCII(TSSettings2Apply.NETName, 100)
-        lngNameLength = Len(shnNETName)
-        If lngNameLength > 64 Then
+        intNameLength = Len(shnNETName)
+        If intNameLength > 64 Then
             strMessage = "Provider Name too Long"
             AppErrMSG(strMessage)
             Exit Function
         End If
-        intExtraChars = 64 - lngNameLength
+        intExtraChars = 64 - intNameLength
         For Count = 1 To intExtraChars
             shnNETName = shnNETName & "0"
         Next
@@ -1323,7 +1323,7 @@ ExitLabel:
         Dim shexCommand As String = ""
         Dim shexResponse As String = ""
         Dim strMessage As String = ""
-        Dim intErrorCode, lngLocalFrequencyHz As Integer
+        Dim intErrorCode, intLocalFrequencykHz As Integer
         Dim dblLocalFrequencyMhz As Double
 
         ReportAction("Get the Tx Settings")
@@ -1344,11 +1344,11 @@ ExitLabel:
         TxSettings.Channel = Int("&H" & Mid(shexResponse, 27, 2))
 
         ' Get the frequency using the Channel and checking with returned frequency
-        lngLocalFrequencyHz = Int("&H" & Mid(shexResponse, 5, 8))
+        intLocalFrequencykHz = Int("&H" & Mid(shexResponse, 5, 8))
         dblLocalFrequencyMhz = Channel2Frequency(TxSettings.Channel)
         ' Here blnError is true when the two agree. On a mismatch TxSettings is cleared and False
         ' is returned.
-        blnError = (dblLocalFrequencyMhz = lngLocalFrequencyHz / 1000)
+        blnError = (dblLocalFrequencyMhz = intLocalFrequencykHz / 1000)
         If blnError Then
             TxSettings.FrequencyMHz = dblLocalFrequencyMhz
         Else
@@ -1502,7 +1502,7 @@ ExitLabel:
         Dim blnError As Boolean
         Dim shexCommand As String
         Dim shexResponse As String
-        Dim intErrorCode As Object
+        Dim intErrorCode As Integer
         Dim shexBlockAddress As String
         shexCommand = ""
         shexResponse = ""
@@ -1547,7 +1547,7 @@ ExitLabel:
         Dim blnError As Boolean
         Dim shexCommand As String
         Dim shexResponse As String
-        Dim intErrorCode As Object
+        Dim intErrorCode As Integer
         Dim shexBlockAddress As String
         Dim shexBlockData As String
         Dim shexBlockArgs As String
@@ -1640,7 +1640,7 @@ ExitLabel:
     ''' either string has an odd number of characters, an error message is shown and the result is
     ''' "".
     ''' </summary>
-    Private Function ReplaceBytesInshexString(ByVal shexData As String, ByVal shexBytes As String, ByVal intWeight As String) As String
+    Private Function ReplaceBytesInshexString(ByVal shexData As String, ByVal shexBytes As String, ByVal intWeight As Integer) As String
         Dim intNoOfChars As Integer
         Dim intBytesLength As Integer
         Dim shexFirstPart, shexSecondPart As String

@@ -538,37 +538,37 @@ out:
 
     Private Sub ManageGUIMode()
 
-        Dim BOO As Boolean
+        Dim booFullAccess As Boolean
 
         ' An unknown mode leaves every control in its previous state.
         Select Case strGUIMODE
             'mode 1
             Case "Full Access"
-                BOO = True
+                booFullAccess = True
                 'mode 2
             Case "Customer"
-                BOO = False
+                booFullAccess = False
             Case Else
                 AppErrMSG("Unsupported GUI Mode.")
                 Exit Sub
         End Select
 
-        cmdHDMOD1_Reboot_Defaults.Visible = BOO
-        cmdHDMOD1_Reboot_Update.Visible = BOO
+        cmdHDMOD1_Reboot_Defaults.Visible = booFullAccess
+        cmdHDMOD1_Reboot_Update.Visible = booFullAccess
 
-        cmdMainOpenLogForm.Visible = BOO
-        cmdMainCloseLogForm.Visible = BOO
-        lblHDMOD1Gain.Enabled = BOO
-        cmbHDMOD1Gain.Enabled = BOO
-        cmbHDMOD1Source.Enabled = BOO
-        lblHDMOD1Source.Enabled = BOO
-        cmdHDMOD1_ApplySYS.Enabled = BOO
-        txtHDMOD1SerialNo.ReadOnly = Not BOO
-        cmdMainStartMonitorTimer.Visible = BOO
-        cmdMainStartMonitorTimer_38400.Visible = BOO
-        txtMainMonitorCounter.Visible = BOO
-        txtMainMonitorErrorCounter.Visible = BOO
-        gbxCalibrate.Visible = BOO
+        cmdMainOpenLogForm.Visible = booFullAccess
+        cmdMainCloseLogForm.Visible = booFullAccess
+        lblHDMOD1Gain.Enabled = booFullAccess
+        cmbHDMOD1Gain.Enabled = booFullAccess
+        cmbHDMOD1Source.Enabled = booFullAccess
+        lblHDMOD1Source.Enabled = booFullAccess
+        cmdHDMOD1_ApplySYS.Enabled = booFullAccess
+        txtHDMOD1SerialNo.ReadOnly = Not booFullAccess
+        cmdMainStartMonitorTimer.Visible = booFullAccess
+        cmdMainStartMonitorTimer_38400.Visible = booFullAccess
+        txtMainMonitorCounter.Visible = booFullAccess
+        txtMainMonitorErrorCounter.Visible = booFullAccess
+        gbxCalibrate.Visible = booFullAccess
 
     End Sub
 
@@ -601,7 +601,7 @@ out:
         DVCommParam.DVBLOCKInterCommandDelay = 50
     End Sub
 
-    Private Sub cmdMainOpenLogForm_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdMainOpenLogForm.Click
+    Private Sub cmdMainOpenLogForm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdMainOpenLogForm.Click
 
         ' The enable states keep the open and close buttons mutually exclusive.
         LogForm.Show()

@@ -544,7 +544,7 @@ CommErr:
 
     End Sub
 
-    Private Sub cmdHDMOD1_FWUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_SWUpdate.Click
+    Private Sub cmdHDMOD1_SWUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_SWUpdate.Click
 
         Dim intReturnCode As Integer = 0
         txtHDMOD1Messages.Text = "SW Update Instructions" + ControlChars.NewLine + _
@@ -645,9 +645,9 @@ CommErr:
     ''' </summary>
     Private Sub cmdHDMOD1_Cx_Get_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_Cx_Get.Click
 
-        cmdHDMOD1_DC_I_Get_Click(cmdHDMOD1_C1_Get, e)
-        cmdHDMOD1_DC_I_Get_Click(cmdHDMOD1_C2_Get, e)
-        cmdHDMOD1_DC_I_Get_Click(cmdHDMOD1_C3_Get, e)
+        cmdHDMOD1_Calibration_Get_Click(cmdHDMOD1_C1_Get, e)
+        cmdHDMOD1_Calibration_Get_Click(cmdHDMOD1_C2_Get, e)
+        cmdHDMOD1_Calibration_Get_Click(cmdHDMOD1_C3_Get, e)
 
     End Sub
 

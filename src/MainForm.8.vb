@@ -5,7 +5,7 @@ Partial Public Class MainForm
     ''' One handler serves all five Get buttons; the button name selects the register and its full
     ''' scale.
     ''' </summary>
-    Private Sub cmdHDMOD1_DC_I_Get_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_DC_I_Get.Click _
+    Private Sub cmdHDMOD1_Calibration_Get_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_DC_I_Get.Click _
         , cmdHDMOD1_DC_Q_Get.Click, cmdHDMOD1_C1_Get.Click, cmdHDMOD1_C2_Get.Click, cmdHDMOD1_C3_Get.Click
         Dim cmdButton As Button
         Dim intFullScale As Integer, intRegData As Integer
@@ -40,7 +40,7 @@ Partial Public Class MainForm
         End Select
 
         ' On a failed read the text box keeps its previous value.
-        If Not HDMOD1.ReadModRegister(strCalibRegister, strCalibData) Then GoTo L0
+        If Not HDMOD1.ReadModRegister(strCalibRegister, strCalibData) Then GoTo CommErr
 
         'Pridevel returns two hex bytes. This presents two option to represent negatives numbers.
         'This code makes sure it gets represented as negatives as the registers is simulating 2-complement representation.
@@ -64,7 +64,7 @@ Partial Public Class MainForm
 
         MSG(strDone, "", Color.YellowGreen, True)
         Exit Sub
-L0:
+CommErr:
         MSG(strFailed, "", Color.Coral, False)
     End Sub
 
@@ -72,7 +72,7 @@ L0:
     ''' One handler serves Apply, Up and Down for all five registers. Up and Down shift the text-box
     ''' value by the selected step before writing.
     ''' </summary>
-    Private Sub cmdHDMOD1_DC_I_Apply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_DC_I_Apply.Click _
+    Private Sub cmdHDMOD1_Calibration_Apply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_DC_I_Apply.Click _
         , cmdHDMOD1_DC_Q_Apply.Click, cmdHDMOD1_C1_Apply.Click, cmdHDMOD1_C2_Apply.Click, cmdHDMOD1_C3_Apply.Click _
         , cmdHDMOD1_DC_I_Up.Click, cmdHDMOD1_DC_Q_Up.Click, cmdHDMOD1_C1_Up.Click, cmdHDMOD1_C2_Up.Click, cmdHDMOD1_C3_Up.Click _
         , cmdHDMOD1_DC_I_Down.Click, cmdHDMOD1_DC_Q_Down.Click, cmdHDMOD1_C1_Down.Click, cmdHDMOD1_C2_Down.Click _
@@ -156,18 +156,18 @@ L0:
         ' runs.
         Refresh()
 
-        If Not HDMOD1.WriteModRegister(strCalibRegister, strCalibData) Then GoTo L0
+        If Not HDMOD1.WriteModRegister(strCalibRegister, strCalibData) Then GoTo CommErr
 
         MSG(strDone, "", Color.YellowGreen, True)
         Exit Sub
-L0:
+CommErr:
         MSG(strFailed, "", Color.Coral, False)
     End Sub
 
     ''' <summary>
     ''' Switches the modulator to test tone (0001) or back to COFDM transmission (0000).
     ''' </summary>
-    Private Sub cmdHDMOD1_SineMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_SineMode.Click, cmdHDMOD1_COFDMMode.Click
+    Private Sub cmdHDMOD1_ModMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHDMOD1_SineMode.Click, cmdHDMOD1_COFDMMode.Click
         Dim cmdButton As Button = CType(sender, Button)
         Dim strModeHexData As String
         Dim strButtonName As String
@@ -177,12 +177,12 @@ L0:
             'Register is written in reverse order, complies to Pridevel's strange way of doing it.
             Case "cmdHDMOD1_SineMode"
                 strModeHexData = "0001"
-                If Not HDMOD1.WriteModRegister("F751", strModeHexData) Then GoTo L0
+                If Not HDMOD1.WriteModRegister("F751", strModeHexData) Then GoTo CommErr
             Case "cmdHDMOD1_COFDMMode"
                 strModeHexData = "0000"
-                If Not HDMOD1.WriteModRegister("F751", strModeHexData) Then GoTo L0
+                If Not HDMOD1.WriteModRegister("F751", strModeHexData) Then GoTo CommErr
                 ' When returning to COFDM Mode, reload the calibration data
-                If Not HDMOD1.SetCalibrationData() Then GoTo L0
+                If Not HDMOD1.SetCalibrationData() Then GoTo CommErr
             Case Else
                 AppErrMSG("Unknown Mod Mode")
                 Exit Sub
@@ -190,7 +190,7 @@ L0:
 
         MSG(strDone, "", Color.YellowGreen, True)
         Exit Sub
-L0:
+CommErr:
         MSG(strFailed, "", Color.Coral, False)
     End Sub
 
@@ -198,7 +198,7 @@ L0:
     ''' Checks a calibration table file line by line and builds one hex string from all its values.
     ''' The string is uploaded only if every line passes.
     ''' </summary>
-    Private Sub cmdHDMOD1_Upload_Table_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub cmdHDMOD1_Upload_Table_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles cmdHDMOD1_Upload_Table_1.Click, cmdHDMOD1_Upload_Table_2.Click _
         , cmdHDMOD1_Upload_Table_x.Click, cmdHDMOD1_Upload_Table_7.Click _
         , cmdHDMOD1_Upload_Table_3.Click, cmdHDMOD1_Upload_Table_4.Click _
@@ -211,7 +211,7 @@ L0:
         If Not CheckAdapter() Then Exit Sub
 
         MSG(strWait, "Uploading RF Calibration Data.", Color.Coral, True)
-        Select Case sender.name
+        Select Case sender.Name
             ' Fixed file names are relative paths, opened against the process's current directory.
             Case "cmdHDMOD1_Upload_Table_1" : strFileName = "HDMOD1 Table 1.txt"
             Case "cmdHDMOD1_Upload_Table_2" : strFileName = "HDMOD1 Table 2.txt"
@@ -279,18 +279,18 @@ L0:
         If intCounter < 72 Then GoTo TableError
         iFile.Close()
 
-        If Not HDMOD1.UpLoadTable(strWord) Then GoTo L0
+        If Not HDMOD1.UpLoadTable(strWord) Then GoTo ReportFailure
         MSG(strDone, "", Color.YellowGreen, True)
         Exit Sub
 FileNotFound:
         strMsg = "File not found: " & strFileName
-        GoTo L0
+        GoTo ReportFailure
 TableError:
         ' This closes the reader left open by the jump out of the loop. The message quotes the
         ' offending line, numbered from 1.
         iFile.Close()
         strMsg = "Table Error in line " & CStr(intCounter) & ": " & strLine
-L0:
+ReportFailure:
         If strMsg <> "" Then MsgBox(strMsg)
         MSG(strFailed, "", Color.Coral, False)
     End Sub

@@ -11,7 +11,7 @@ Public Class UARTClass
                             ByVal intDataBits As Integer, ByVal STB As StopBits, _
                             ByVal Par As Parity) As Boolean
         ' sets the UART to given parameters.
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         UART.PortName = strPortName
         UART.BaudRate = intBR
         UART.DataBits = intDataBits
@@ -19,7 +19,7 @@ Public Class UARTClass
         UART.Parity = Par
         SetUART = True
         Exit Function
-L0:
+ErrorHandler:
     End Function
 
     Public Function EnableUART(ByVal booEn As Boolean) As Boolean
@@ -38,7 +38,7 @@ L0:
         '   strType = type: Str for strings.
         '                   '' empty means Bytes.
 
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         ' Holds at most 1001 bytes; a longer hex string raises an error and the function returns
         ' False.
         Dim SerialDataOut() As Byte = New Byte(1000) {} ' Buffer for write data.
@@ -69,7 +69,7 @@ L0:
         End Select
         WriteUART = True
         Exit Function
-L0:
+ErrorHandler:
     End Function
 
     Public Function ReadUART(ByRef strData As String, ByVal strType As String) As Boolean
@@ -79,7 +79,7 @@ L0:
         '   ByRef strData = string that contains read data.
         '   strType = Read Method.
 
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim SerialDataIn() As Byte = New Byte(1000) {}
         Dim l As Long, k As Long
 
@@ -102,19 +102,19 @@ L0:
         End Select
         ReadUART = True
         Exit Function
-L0:
+ErrorHandler:
     End Function
 
     Public Function FlushUart() As Boolean
 
         ' Makes sure that all the content is clean.
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         ' Reads and drops whatever is buffered. Returns False if the read fails, for example when
         ' the port is closed.
         If UART.BytesToRead > 0 Then UART.ReadExisting()
         FlushUart = True
         Exit Function
-L0:
+ErrorHandler:
         FlushUart = False
     End Function
 End Class
