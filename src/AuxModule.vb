@@ -189,7 +189,7 @@ Module AuxModule
         ' "000A". Longer data keeps its rightmost digits, so "12345" becomes "2345".
         TargetRegLen = RegLenInBytes * NumberByteLen - Len(RegData)
         If TargetRegLen < 0 Then
-            MsgBox("The lenght of the provided Data: " & RegData & " is bigger than the lenght of the target register." & Chr(13) & _
+            MsgBox("The lenght of the provided Data: " & RegData & " is bigger than the lenght of the target register." & vbCr & _
                 "Data Bytes have been left trimmed.", MsgBoxStyle.Information)
             Return Right(RegData, RegLenInBytes * NumberByteLen)
         End If
@@ -549,7 +549,7 @@ Module AuxModule
             ' Channel 5 to 12
             intChannelorigin = 5
         ElseIf (intChannel >= 21 And intChannel <= 69) Then
-            strChannelsFrequency = "474.0 482.0 490.0 498.0 506.0 514.0 522.0 530.0 538.0 546.0 554.0 562.0 570.0 578.0 586.0 594.0 602.0 610.0 618.0 626.0 634.0 642.0 650.0 658.0 666.0 674.0 682.0 690.0 698.0" & Chr(9) & _
+            strChannelsFrequency = "474.0 482.0 490.0 498.0 506.0 514.0 522.0 530.0 538.0 546.0 554.0 562.0 570.0 578.0 586.0 594.0 602.0 610.0 618.0 626.0 634.0 642.0 650.0 658.0 666.0 674.0 682.0 690.0 698.0" & vbTab & _
             "706.0 714.0 722.0 730.0 738.0 746.0 754.0 762.0 770.0 778.0 786.0 794.0 802.0 810.0 818.0 826.0 834.0 842.0 850.0 858.0"
             intChannelorigin = 21
         Else

@@ -1458,9 +1458,7 @@ ExitLabel:
 
 #End Region
 
-#Region "Not Yet Implemented"
-
-#Region "Private Calibration Functions"
+#Region "Public Calibration Functions"
     ''' <summary>
     ''' Sends command 90 with no arguments, waits ApplyCalibrationResponseDelay and polls. Only the
     ''' one-byte length of the reply is checked.
@@ -1497,7 +1495,7 @@ ExitLabel:
     End Function
 #End Region
 
-#Region "Private Modulator Register R/W Functions"
+#Region "Public Modulator Register R/W Functions"
     Public Function ReadModRegister(ByVal shexRegAddress As String, ByRef shexRegValue As String) As Boolean
         Dim blnError As Boolean
         Dim shexCommand As String
@@ -1589,7 +1587,7 @@ ExitLabel:
     End Function
 #End Region
 
-#Region "Private Modulator Table Data Functions"
+#Region "Public Modulator Table Data Functions"
     Public Function UpLoadTable(ByVal shexTableData As String) As Boolean
 
         Dim blnError As Boolean
@@ -1628,8 +1626,6 @@ ExitLabel:
 ExitLabel:
         ' User-defined error handling goes here.
     End Function
-#End Region
-
 #End Region
 
 #Region "Private Helper Functions"

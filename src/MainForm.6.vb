@@ -272,9 +272,9 @@ Partial Public Class MainForm
 
         End If
 
-        ' Applies to every reseller. It replaces the model name chosen above and hides the second
-        ' and third About lines, so the texts set for them never show.
-        If True Then
+        ' The general model, which this build is for every reseller, replaces the model name chosen
+        ' above and hides the second and third About lines, so the texts set for them never show.
+        If booGeneralModel Then
             strModel = "HD Modulator"
             lblAboutModel2.Visible = False
             lblAboutModel3.Visible = False
@@ -341,8 +341,6 @@ Partial Public Class MainForm
 
         lblMainAdapterStatus.Text = strMSGNotConnected
 
-        Exit Sub
-
     End Sub
 
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -360,7 +358,6 @@ Partial Public Class MainForm
         ' Forces a repaint so the message shows while blocking serial work on the UI thread
         ' follows.
         Refresh()
-        Exit Sub
     End Sub
 
     Private Sub cmdMainConnect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdMainConnect.Click
@@ -383,16 +380,12 @@ Partial Public Class MainForm
 
         End If
 
-        Exit Sub
-
     End Sub
 
     Private Sub cmdMainDisconnect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdMainDisconnect.Click
 
         OpenAndConfigureCommunicationAdapter(False, False)
         ManageCommControls(False)
-
-        Exit Sub
 
     End Sub
 
@@ -531,8 +524,6 @@ out:
         End If
 
         ManageGUIMode()
-
-        Exit Sub
 
     End Sub
 

@@ -511,15 +511,11 @@ CommErr:
         If CheckAdapter() = False Then Exit Sub
         '-------------------------------------
 
-        If True Then
-
-            Dim yn As Integer
-            yn = MsgBox("Are you sure you want default parameters to be uploaded to the device?" + Chr(13) + Chr(10) + "All existing parameters will be overwritten!", MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Warning")
-            ' The dialog offers only OK and Cancel, so only OK goes on to overwrite the device
-            ' parameters.
-            If yn = MsgBoxResult.Cancel Then Exit Sub
-
-        End If
+        Dim yn As Integer
+        yn = MsgBox("Are you sure you want default parameters to be uploaded to the device?" + ControlChars.NewLine + "All existing parameters will be overwritten!", MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Warning")
+        ' The dialog offers only OK and Cancel, so only OK goes on to overwrite the device
+        ' parameters.
+        If yn = MsgBoxResult.Cancel Then Exit Sub
 
         MSG(strWait, "Applying Factory Defaults. This action takes some time to complete.", Color.Coral, True)
 
