@@ -58,4 +58,9 @@ Partial Class MainForm
 	Public WithEvents cmdHDMOD1_Upload_Table_x As System.Windows.Forms.Button
 	Public WithEvents cmdHDMOD1_Upload_Table_7 As System.Windows.Forms.Button
 	Public WithEvents cmdHDMOD1_Upload_Table_6 As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_Upload_Table_5 As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_Upload_Table_4 As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_Upload_Table_3 As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_Upload_Table_2 As System.Windows.Forms.Button
+	Public WithEvents cmdHDMOD1_Upload_Table_1 As System.Windows.Forms.Button
 End Class

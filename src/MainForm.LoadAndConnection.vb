@@ -3,12 +3,6 @@ Option Explicit On
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Public WithEvents cmdHDMOD1_Upload_Table_5 As System.Windows.Forms.Button
-    Public WithEvents cmdHDMOD1_Upload_Table_4 As System.Windows.Forms.Button
-    Public WithEvents cmdHDMOD1_Upload_Table_3 As System.Windows.Forms.Button
-    Public WithEvents cmdHDMOD1_Upload_Table_2 As System.Windows.Forms.Button
-    Public WithEvents cmdHDMOD1_Upload_Table_1 As System.Windows.Forms.Button
-
     ''' <summary>
     ''' Runs once per form instance. Fills the port list, then sets the GUI mode and reseller
     ''' branding, then colours the buttons; the colour loops need the colours chosen by the branding
