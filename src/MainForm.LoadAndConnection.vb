@@ -266,7 +266,7 @@ Partial Public Class MainForm
 
         End If
 
-        ' The general model, which this build is for every reseller, replaces the model name chosen
+        ' This build is the general model for every reseller: it replaces the model name chosen
         ' above and hides the second and third About lines, so the texts set for them never show.
         If booGeneralModel Then
             strModel = "HD Modulator"
